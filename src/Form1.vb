@@ -30,7 +30,6 @@ Public Class Form1
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim Zusatzertrag As Point = New Point(210, 120)
         Dim Time1 As Single
         ' The countdown drops by 0.01 per tick, so 30 seconds takes 3000 ticks; the game ends once
         ' Time1 goes below zero.
@@ -43,7 +42,7 @@ Public Class Form1
             Timer2.Enabled = False
             Label1.Text = "00.00"
             With PictureBox1
-                .Location = Zusatzertrag
+                .Location = New Point(210, 120)
                 .Visible = True
             End With
         End If
