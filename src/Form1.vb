@@ -30,13 +30,13 @@ Public Class Form1
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim Time1 As Single
+        Dim TimeLeft As Single
         ' The countdown drops by 0.01 per tick, so 30 seconds takes 3000 ticks; the game ends once
-        ' Time1 goes below zero.
+        ' TimeLeft goes below zero.
         TimeCount = TimeCount + 0.01
-        Time1 = 30 - TimeCount
-        Label1.Text = Format(Time1, "00.00")
-        If Time1 < 0 Then
+        TimeLeft = 30 - TimeCount
+        Label1.Text = Format(TimeLeft, "00.00")
+        If TimeLeft < 0 Then
             Timer1.Enabled = False
             Button1.Enabled = True
             Timer2.Enabled = False
